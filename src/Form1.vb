@@ -44,6 +44,21 @@ Public Class Form1
         AddHandler FormClosing, AddressOf Form1_FormClosing
     End Sub
 
+    'Excel mit Tabelle und erster Messreihe anlegen, dann den im Menü vorgewählten COM1 öffnen
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Exl = New Excel.Application
+        Exl.Visible = True
+        ArbMappe = Exl.Workbooks.Add()
+        Tabelle = ArbMappe.Worksheets(1)
+        neueMessreihe()
+        ComEinstellen("COM1")
+    End Sub
+
+    'COM-Port beim Beenden schließen
+    Private Sub Form1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+        SerialPort1.Close()
+    End Sub
+
     'Hier kann momentan nur Positive Werte hinzufügen
     Private Sub Uebernehmen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Uebernehmen.Click
         neuerMesswert(TextBox1.Text)
