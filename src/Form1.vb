@@ -302,7 +302,7 @@ Public Class Form1
     End Sub
 
     'Anleitung aufrufen
-    Private Sub AnleitungToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AnleitungToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnleitungToolStripMenuItem.Click
         Dim WordObject 'Variable Deklarieren 
 
         WordObject = CreateObject("Word.Application")
@@ -312,7 +312,7 @@ Public Class Form1
     End Sub
 
     'Zeigt das Popup Textfeld mit den Versionsdaten und so weiter
-    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
         ' Anzeige der Dialogbox
         AboutBox1.Show()
     End Sub
