@@ -1,4 +1,3 @@
-
 ' The tests drive the real Form1 on one thread, one test after another.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
