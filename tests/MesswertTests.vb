@@ -11,6 +11,11 @@ Public Class MesswertTests
         Return Blatt(Fenster).ChartObjects(Messreihe - 1).Chart
     End Function
 
+    ''' <summary>First row, first column, last row and last column of the chart's source range.</summary>
+    Private Shared Function Quelle(ByVal Graph As Excel.Chart) As Integer()
+        Return {Graph.Source.Row, Graph.Source.Column, Graph.Source.LastRow, Graph.Source.LastColumn}
+    End Function
+
     <Fact>
     Public Sub TwoValuesGoIntoSeriesOneAndSetUpItsChart()
         Using Fenster = Starten()
@@ -19,7 +24,7 @@ Public Class MesswertTests
             Eingeben(Fenster, "34")
             Assert.Equal({CUInt(1), "12", CUInt(2), "34"}, {Zelle(Fenster, 16, 1), Zelle(Fenster, 16, 2), Zelle(Fenster, 17, 1), Zelle(Fenster, 17, 2)})
             Dim Graph = Diagramm(Fenster, 1)
-            Assert.Equal({16, 2, 17, 2}, {Graph.Source.Row, Graph.Source.Column, Graph.Source.LastRow, Graph.Source.LastColumn})
+            Assert.Equal({16, 2, 17, 2}, Quelle(Graph))
             Assert.True(Graph.HasTitle)
             Assert.Equal("Messreihe 1", Graph.ChartTitle.Text)
             Assert.Equal(100, Graph.Axes(Excel.XlAxisType.xlCategory).MaximumScale)
@@ -82,13 +87,13 @@ Public Class MesswertTests
             Assert.Equal("Komplett", Fenster.AnsichtDiagramm.Text)
             Eingeben(Fenster, Enumerable.Repeat("5", 150).ToArray)
             Dim Graph = Diagramm(Fenster, 1), Achse = Graph.Axes(Excel.XlAxisType.xlCategory)
-            Assert.Equal({65, 1, 165, 2}, {Graph.Source.Row, Graph.Source.Column, Graph.Source.LastRow, Graph.Source.LastColumn})
+            Assert.Equal({65, 1, 165, 2}, Quelle(Graph))
             Assert.Equal({50.0, 150.0}, {Achse.MinimumScale, Achse.MaximumScale})
             Assert.False(Achse.MinimumScaleIsAuto)
 
             Fenster.AnsichtDiagramm.PerformClick()
             Eingeben(Fenster, "5")
-            Assert.Equal({16, 2, 166, 2}, {Graph.Source.Row, Graph.Source.Column, Graph.Source.LastRow, Graph.Source.LastColumn})
+            Assert.Equal({16, 2, 166, 2}, Quelle(Graph))
             Assert.Equal({1.0, 151.0}, {Achse.MinimumScale, Achse.MaximumScale})
         End Using
     End Sub
