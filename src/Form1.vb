@@ -88,7 +88,7 @@ Public Class Form1
             Pause.Text = "Pause"                            'Neuen Text für den Pause-Button
             Timer1.Enabled = True                           'Zufallszahlen-Timer aktivieren
         ElseIf Pause.Text = "Pause" Then
-            SerialPort1.Open()
+            ComEinstellen(SerialPort1.PortName)
             Uebernehmen.Enabled = True
             TextBox1.Enabled = True
             Pause.Text = "Zufallszahlen"
@@ -245,13 +245,16 @@ Public Class Form1
         Dim Datenbyte As Byte
         ReDim SerialData(0)
 
-        ' Exactly one byte is taken per event.
-        SerialPort1.Read(SerialData, 0, 1)    'Daten vom seriellen Port einlesen (Pufferung übernimmt automatisch VB !)
+        ' One event may stand for several bytes, so every waiting byte is taken.
+        Do While SerialPort1.BytesToRead > 0
+            SerialPort1.Read(SerialData, 0, 1)    'Daten vom seriellen Port einlesen (Pufferung übernimmt automatisch VB !)
 
-        Datenbyte = SerialData(0)
-        ' DataReceived runs on a worker thread; Invoke moves the byte onto the form's thread,
-        ' where Excel and the controls are used, and waits until it is handled.
-        Me.Invoke(DatenErhalten, Datenbyte)   'Weiterleiten an Hauptform
+            Datenbyte = SerialData(0)
+            ' DataReceived runs on a worker thread; BeginInvoke queues the byte, in order, for the
+            ' form's thread, where Excel and the controls are used, and does not wait, so closing
+            ' the port on that thread cannot hang on this event.
+            Me.BeginInvoke(DatenErhalten, Datenbyte)   'Weiterleiten an Hauptform
+        Loop
     End Sub
 
     'Wird aufgerufen wenn Daten empfangen wurden
@@ -366,10 +369,10 @@ Public Class Form1
 
 #Region "BaudRate Einstellungen"
     Private Sub ToolStripMenuItem2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
-        ' The port is open afterwards whatever its state before.
+        ' The port is reopened with the new rate, except while test values run; Pause opens it then.
         SerialPort1.Close()
         SerialPort1.BaudRate = 9600
-        SerialPort1.Open()
+        If Timer1.Enabled = False Then ComEinstellen(SerialPort1.PortName)
         ToolStripMenuItem2.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
         ToolStripMenuItem3.DisplayStyle = ToolStripItemDisplayStyle.Text
         ToolStripMenuItem4.DisplayStyle = ToolStripItemDisplayStyle.Text
@@ -379,7 +382,7 @@ Public Class Form1
     Private Sub ToolStripMenuItem3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem3.Click
         SerialPort1.Close()
         SerialPort1.BaudRate = 19200
-        SerialPort1.Open()
+        If Timer1.Enabled = False Then ComEinstellen(SerialPort1.PortName)
         ToolStripMenuItem2.DisplayStyle = ToolStripItemDisplayStyle.Text
         ToolStripMenuItem3.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
         ToolStripMenuItem4.DisplayStyle = ToolStripItemDisplayStyle.Text
@@ -389,7 +392,7 @@ Public Class Form1
     Private Sub ToolStripMenuItem4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem4.Click
         SerialPort1.Close()
         SerialPort1.BaudRate = 38400
-        SerialPort1.Open()
+        If Timer1.Enabled = False Then ComEinstellen(SerialPort1.PortName)
         ToolStripMenuItem2.DisplayStyle = ToolStripItemDisplayStyle.Text
         ToolStripMenuItem3.DisplayStyle = ToolStripItemDisplayStyle.Text
         ToolStripMenuItem4.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText
@@ -399,7 +402,7 @@ Public Class Form1
     Private Sub ToolStripMenuItem5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem5.Click
         SerialPort1.Close()
         SerialPort1.BaudRate = 57600
-        SerialPort1.Open()
+        If Timer1.Enabled = False Then ComEinstellen(SerialPort1.PortName)
         ToolStripMenuItem2.DisplayStyle = ToolStripItemDisplayStyle.Text
         ToolStripMenuItem3.DisplayStyle = ToolStripItemDisplayStyle.Text
         ToolStripMenuItem4.DisplayStyle = ToolStripItemDisplayStyle.Text
@@ -409,7 +412,7 @@ Public Class Form1
     Private Sub ToolStripMenuItem6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem6.Click
         SerialPort1.Close()
         SerialPort1.BaudRate = 115200
-        SerialPort1.Open()
+        If Timer1.Enabled = False Then ComEinstellen(SerialPort1.PortName)
         ToolStripMenuItem2.DisplayStyle = ToolStripItemDisplayStyle.Text
         ToolStripMenuItem3.DisplayStyle = ToolStripItemDisplayStyle.Text
         ToolStripMenuItem4.DisplayStyle = ToolStripItemDisplayStyle.Text

@@ -12,11 +12,15 @@ Public Class ComPortTests
     End Sub
 
     <Fact>
-    Public Sub BaudRateIsSetBeforeThePortOpens()
+    Public Sub BaudRateReopensThePortButNotWhileTestValuesRun()
         Using Fenster = Starten()
-            ' Opening COM1 afterwards fails here, where it is not there.
-            Assert.Throws(Of IO.IOException)(AddressOf Fenster.ToolStripMenuItem2.PerformClick)
+            ' COM1 is not there, so reopening it says so.
+            Assert.Equal({"COM1 nicht verfügbar"}, MitMeldungen(AddressOf Fenster.ToolStripMenuItem2.PerformClick))
             Assert.Equal(9600, Fenster.SerialPort1.BaudRate)
+            Fenster.Pause.PerformClick()
+            Assert.Empty(MitMeldungen(AddressOf Fenster.ToolStripMenuItem3.PerformClick))
+            Assert.Equal(19200, Fenster.SerialPort1.BaudRate)
+            Assert.False(Fenster.SerialPort1.IsOpen)
         End Using
     End Sub
 

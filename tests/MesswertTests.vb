@@ -75,8 +75,10 @@ Public Class MesswertTests
             End While
             Dim Erwartet = Enumerable.Range(1, 18).Select(Function(i) CObj(CUInt(i * 20))).Concat({CUInt(20)})
             Assert.Equal(Erwartet, Enumerable.Range(16, 19).Select(Function(Zeile) Zelle(Fenster, Zeile, 2)))
-            ' "Pause" reopens the port first; COM1 is not there, so that is as far as it gets here.
-            Assert.Throws(Of IO.IOException)(AddressOf Fenster.Pause.PerformClick)
+            ' "Pause" reopens the port; COM1 is not there, so it says so and still stops the test values.
+            Assert.Equal({"COM1 nicht verfügbar"}, MitMeldungen(AddressOf Fenster.Pause.PerformClick))
+            Assert.False(Fenster.Timer1.Enabled)
+            Assert.True(Fenster.Uebernehmen.Enabled And Fenster.TextBox1.Enabled)
         End Using
     End Sub
 
