@@ -124,8 +124,8 @@ Public Class Form1
         ' Row = count + 15, so the first value lands in row 16, just below the header row
         ' ExcelOffset. Series n uses column (n-1)*4+1 for Nummer and the next one for Wert, e.g.
         ' series 3 uses columns 9 and 10.
-        Tabelle.Cells(AnzahlMesswerte + 15, (Messreihe - 1) * 4 + 1 + 1).Value = Wert
-        Tabelle.Cells(AnzahlMesswerte + 15, (Messreihe - 1) * 4 + 1).Value = AnzahlMesswerte
+        Tabelle.Cells(AnzahlMesswerte + ExcelOffset, ExcelSpalte + 1).Value = Wert
+        Tabelle.Cells(AnzahlMesswerte + ExcelOffset, ExcelSpalte).Value = AnzahlMesswerte
 
         ' A single value is written to the sheet but not plotted; the chart is first set up from
         ' the second value.
@@ -133,7 +133,7 @@ Public Class Form1
             If (((DiagrammKomplett = False)) And (AnzahlMesswerte > Diagrammausschnitt)) Then  'Ausschnitt
                 ' Ausschnitt spans both columns from row count+15-100 to count+15, e.g. 250 values
                 ' give rows 165 to 265.
-                Graph.SetSourceData(Source:=Tabelle.Range(Tabelle.Cells(AnzahlMesswerte + 15 - 100, (Messreihe - 1) * 4 + 1), Tabelle.Cells(AnzahlMesswerte + 15, (Messreihe - 1) * 4 + 2)))
+                Graph.SetSourceData(Source:=Tabelle.Range(Tabelle.Cells(AnzahlMesswerte + ExcelOffset - 100, ExcelSpalte), Tabelle.Cells(AnzahlMesswerte + ExcelOffset, ExcelSpalte + 1)))
 
                 nAchse.MinimumScaleIsAuto = False
                 ' With 250 values the axis shows 150 to 250, so the window follows the newest
@@ -143,7 +143,7 @@ Public Class Form1
 
             Else    'Komplett
                 ' Komplett takes only the Wert column from row 16 to the last filled row.
-                Graph.SetSourceData(Source:=Tabelle.Range(Tabelle.Cells(16, (Messreihe - 1) * 4 + 2), Tabelle.Cells(AnzahlMesswerte + 15, (Messreihe - 1) * 4 + 2)))
+                Graph.SetSourceData(Source:=Tabelle.Range(Tabelle.Cells(16, ExcelSpalte + 1), Tabelle.Cells(AnzahlMesswerte + ExcelOffset, ExcelSpalte + 1)))
 
                 nAchse.MinimumScale = 1 'Eine Achse kann erst ab 1 starten
                 ' Below 101 values the maximum stays at the 100 set on the second value, so the
@@ -183,9 +183,9 @@ Public Class Form1
 
             ' Row 14 holds the series title and row 15 the headers; two empty columns stay between
             ' series.
-            Tabelle.Cells(14, (Messreihe - 1) * 4 + 1).value = "Messreihe " & Messreihe
-            Tabelle.Cells(ExcelOffset, (Messreihe - 1) * 4 + 1).Value = "Nummer"
-            Tabelle.Cells(ExcelOffset, (Messreihe - 1) * 4 + 1 + 1).Value = "Wert"
+            Tabelle.Cells(14, ExcelSpalte).Value = "Messreihe " & Messreihe
+            Tabelle.Cells(ExcelOffset, ExcelSpalte).Value = "Nummer"
+            Tabelle.Cells(ExcelOffset, ExcelSpalte + 1).Value = "Wert"
 
             ' Charts are 400 high and placed 410 apart, e.g. series 1 at top 40 and series 2 at
             ' top 450.
