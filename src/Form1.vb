@@ -133,12 +133,12 @@ Public Class Form1
             If (((DiagrammKomplett = False)) And (AnzahlMesswerte > Diagrammausschnitt)) Then  'Ausschnitt
                 ' Ausschnitt spans both columns from row count+15-100 to count+15, e.g. 250 values
                 ' give rows 165 to 265.
-                Graph.SetSourceData(Source:=Tabelle.Range(Tabelle.Cells(AnzahlMesswerte + ExcelOffset - 100, ExcelSpalte), Tabelle.Cells(AnzahlMesswerte + ExcelOffset, ExcelSpalte + 1)))
+                Graph.SetSourceData(Source:=Tabelle.Range(Tabelle.Cells(AnzahlMesswerte + ExcelOffset - Diagrammausschnitt, ExcelSpalte), Tabelle.Cells(AnzahlMesswerte + ExcelOffset, ExcelSpalte + 1)))
 
                 nAchse.MinimumScaleIsAuto = False
                 ' With 250 values the axis shows 150 to 250, so the window follows the newest
                 ' value.
-                nAchse.MinimumScale = AnzahlMesswerte - 100
+                nAchse.MinimumScale = AnzahlMesswerte - Diagrammausschnitt
                 nAchse.MaximumScale = AnzahlMesswerte
 
             Else    'Komplett
@@ -163,7 +163,7 @@ Public Class Form1
             Graph.HasLegend = False
             Graph.HasTitle = True
             Graph.ChartTitle.Text = "Messreihe " & Messreihe
-            nAchse.MaximumScale = 100
+            nAchse.MaximumScale = Diagrammausschnitt
         End If
 
         ' At 32000 values a new series and chart start and the count goes back to 0. If no series
