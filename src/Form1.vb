@@ -222,7 +222,7 @@ Public Class Form1
             .DtrEnable = False
             .Handshake = System.IO.Ports.Handshake.None
             .Parity = System.IO.Ports.Parity.None
-            .ParityReplace = CByte(63)
+            .ParityReplace = 63
             .ReadBufferSize = 4096
             ' -1 means no timeout; a read waits until data arrives.
             .ReadTimeout = -1
@@ -242,18 +242,16 @@ Public Class Form1
     'Empfangene Daten an Hauptform durchschleifen
     Public Sub SerialPort1_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
         Dim SerialData As Byte()
-        Dim Datenbyte As Byte
         ReDim SerialData(0)
 
         ' One event may stand for several bytes, so every waiting byte is taken.
         Do While SerialPort1.BytesToRead > 0
             SerialPort1.Read(SerialData, 0, 1)    'Daten vom seriellen Port einlesen (Pufferung übernimmt automatisch VB !)
 
-            Datenbyte = SerialData(0)
             ' DataReceived runs on a worker thread; BeginInvoke queues the byte, in order, for the
             ' form's thread, where Excel and the controls are used, and does not wait, so closing
             ' the port on that thread cannot hang on this event.
-            Me.BeginInvoke(DatenErhalten, Datenbyte)   'Weiterleiten an Hauptform
+            Me.BeginInvoke(DatenErhalten, SerialData(0))   'Weiterleiten an Hauptform
         Loop
     End Sub
 
